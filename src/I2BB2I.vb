@@ -1,0 +1,37 @@
+Imports System.Drawing
+Imports System.IO
+Public Class I2BB2I
+    Public Shared Function ImageToByteArray(ByVal img As Image) As Byte()
+        Using ms As New MemoryStream()
+            ' RawFormat keeps the source encoding instead of choosing a new one.
+            img.Save(ms, img.RawFormat)
+            Return ms.ToArray()
+        End Using
+    End Function
+
+    Public Shared Function ImageToBase64(ByVal img As Image) As String
+
+        ' Base64 output is four characters per three bytes, so 300 bytes give 400 characters.
+        Dim bytes As Byte() = ImageToByteArray(img)
+        Dim str As String = Convert.ToBase64String(bytes)
+        Return str
+
+    End Function
+
+    Public Shared Function ByteArrayToImage(ByVal data As Byte()) As Image
+        Using ms As New MemoryStream(data)
+            Dim img As Image = Image.FromStream(ms)
+            Return img
+        End Using
+    End Function
+
+    Public Shared Function Base64ToImage(ByVal text As String) As Image
+
+        ' Text that is not valid Base64 raises FormatException here.
+        Dim data As Byte() = Convert.FromBase64String(text)
+        Dim img As Image = ByteArrayToImage(data)
+        Return img
+
+    End Function
+
+End Class
