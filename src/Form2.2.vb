@@ -9,7 +9,7 @@ Imports System.Net
 Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly ValidCharsrolltbox As String 'To store the valid characters
+    Private ReadOnly ValidCharsrolltbox As String = "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz" 'To store the valid characters
 
     Private Sub PictureBox2_Click_1(sender As Object, e As EventArgs) Handles PictureBox2.Click
         MsgBox("Me has encontrado! Que curioso! Comenta el siguiente codigo en cualquier video de mi canal y te doy una año gratis! CODIGO: 345543")
@@ -30,7 +30,7 @@ Partial Public Class Form2
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         'CODIGO PARA VER LA ULTIMA VERSION
         'COGEMOS EL ARCHIVO
-        Dim udade As String = getSrc("https://toolbox-updates.example/autoUpdater/version.txt")
+        Dim udade As String = getSrc(My.Settings.updateServer & "version.txt")
         'COMPROBAMOS VERSION
 
         If udade.Contains(My.Settings.version) Then
@@ -45,16 +45,16 @@ Partial Public Class Form2
                 My.Computer.FileSystem.DeleteFile(CurDir() & "/updates/AlmeVan_Setup.exe")
                 MsgBox("Ok, Descargando lo ultimo...")
                 'DESCARGAMOS EL ARCHIVO DE AUTOINSTALACION CON LA ULTIMA VERSION
-                My.Computer.Network.DownloadFile("https://toolbox-updates.example/autoUpdater/" & udade & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
+                My.Computer.Network.DownloadFile(My.Settings.updateServer & udade & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
                 MsgBox("Listo")
             Else
                 MsgBox("Ok, Descargando...")
                 'DESCARGAMOS EL ARCHIVO DE AUTOINSTALACION CON LA ULTIMA VERSION
-                My.Computer.Network.DownloadFile("https://toolbox-updates.example/autoUpdater/" & udade & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
+                My.Computer.Network.DownloadFile(My.Settings.updateServer & udade & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
                 MsgBox("Listo")
             End If
-            MsgBox(CurDir() & "\updates\AlmeVan_Setup.exe")
-            System.Diagnostics.Process.Start(CurDir() & "\updates\AlmeVan_Setup.exe")
+            MsgBox(CurDir() & "/updates/AlmeVan_Setup.exe")
+            System.Diagnostics.Process.Start(CurDir() & "/updates/AlmeVan_Setup.exe")
             'CERRAMOS Y MANDAMOS A QUE SE ACTUALICE
             Application.Exit()
             Me.Close()

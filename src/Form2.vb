@@ -34,9 +34,13 @@ Partial Public Class Form2
     Friend WithEvents Button12 As Button
     Friend WithEvents Label16 As Label
 
-    Private intento As Integer
-    Private clave As Integer
-    Private fcon As FirebaseConfig
+    Private intento As Integer = 3
+    Private clave As Integer = 3
+    Private fcon As New FirebaseConfig With
+        {
+            .AuthSecret = "YOUR_FIREBASE_AUTH_SECRET",
+            .BasePath = "https://repairs-db.example/"
+        }
     Private client As IFirebaseClient
     Private intropatinet2 As Object
 
@@ -215,6 +219,10 @@ Partial Public Class Form2
 
                         Button6.Enabled = True
                         Button8.Enabled = True
+                        Button2.Enabled = True
+                        Button3.Enabled = True
+                        Button4.Enabled = True
+                        Button7.Enabled = True
                         PictureBox1.Show()
 
                         ' Si no hay datos en el array (se devuelve un nulo)

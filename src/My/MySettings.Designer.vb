@@ -55,5 +55,33 @@ Namespace My
                 Me("version") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://toolbox-updates.example/autoUpdater/")>  _
+        Public Property updateServer() As String
+            Get
+                Return CType(Me("updateServer"),String)
+            End Get
+            Set
+                Me("updateServer") = value
+            End Set
+        End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.Downloader.My.MySettings
+            Get
+                Return Global.Downloader.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

@@ -1,0 +1,91 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms as the program does: on one STA thread (the default form instances
+''' belong to it), in a working folder of the test run, against the in-process Firebase stand-in.
+''' </summary>
+Public Module Ui
+    Public ReadOnly Firebase As FirebaseServer = StartFirebase()
+
+    Private Function StartFirebase() As FirebaseServer
+        Dim folder = Path.Combine(Path.GetTempPath(), "downloader-tests-" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(folder)
+        Directory.SetCurrentDirectory(folder)
+        Dim port = FreePort()
+        Environment.SetEnvironmentVariable("FIREBASE_URL", "http://127.0.0.1:" & port & "/")
+        Dim server As New FirebaseServer(port, "{}")
+        server.Start()
+        Return server
+    End Function
+
+    Public Function FreePort() As Integer
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Return port
+    End Function
+
+    ''' <summary>Runs body on a new UI thread and closes every form it left open.</summary>
+    Public Sub Run(body As Action)
+        Dim failure As Exception = Nothing
+        Dim ui As New Thread(Sub()
+                                 Try
+                                     body()
+                                 Catch ex As Exception
+                                     failure = ex
+                                 End Try
+                                 For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                     f.Dispose()
+                                 Next
+                             End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        If Not ui.Join(120000) Then Throw New TimeoutException("UI thread did not finish")
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action, answering each message box it shows with the next of buttons ("Yes", "No",
+    ''' "Cancel"; OK when none is left), and returns the boxes' texts in order.
+    ''' </summary>
+    Public Function Answering(action As Action, ParamArray buttons As String()) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim seen As New HashSet(Of Form)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                    If Not seen.Add(box) Then Continue For
+                    texts.Add(CStr(Field(box, "msgbox_text")))
+                    Dim wanted = If(texts.Count <= buttons.Length, buttons(texts.Count - 1), "OK")
+                    Dim choices = CType(Field(box, "buttons"), Button()).Where(Function(b) b IsNot Nothing)
+                    Dim choice = choices.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted)
+                    If choice Is Nothing Then choice = choices.First()
+                    choice.PerformClick()
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+        End Try
+        Return texts
+    End Function
+
+    Private Function Field(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    ''' <summary>Clicks a button and returns the texts of the message boxes it showed.</summary>
+    Public Function Click(button As Button, ParamArray answers As String()) As List(Of String)
+        Return Answering(Sub() button.PerformClick(), answers)
+    End Function
+End Module
