@@ -4,7 +4,7 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build -c Release Downloader.sln -v q -nologo
-mkdir -p run && cd run
+mkdir -p run/updates && cd run
 cp -n ../src/Resources/ferfurojo.png foto.png
 pgrep -f FirebaseServer.exe >/dev/null || { mono ../stubs/FirebaseServer/bin/Release/net48/FirebaseServer.exe ../stubs/FirebaseServer/seed.json 9000 & sleep 1; }
 if [ -z "$DISPLAY" ]; then export DISPLAY=:99; pgrep -x Xvfb >/dev/null || { Xvfb :99 -screen 0 1366x768x24 & sleep 1; }; fi

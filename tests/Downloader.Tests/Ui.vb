@@ -84,6 +84,33 @@ Public Module Ui
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
+    ''' <summary>The program's default form instances of the calling UI thread.</summary>
+    Friend Function Forms() As Downloader.My.MyProject.MyForms
+        Return Downloader.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Serves files (path below the root, bytes) on 127.0.0.1 and returns the root address.</summary>
+    Public Function Serve(files As Dictionary(Of String, Byte())) As String
+        Dim root = "http://127.0.0.1:" & FreePort() & "/"
+        Dim listener As New HttpListener()
+        listener.Prefixes.Add(root)
+        listener.Start()
+        Dim serving As New Thread(Sub()
+                                      While True
+                                          Dim ctx = listener.GetContext()
+                                          Dim body As Byte() = Nothing
+                                          If files.TryGetValue(ctx.Request.Url.AbsolutePath.TrimStart("/"c), body) Then
+                                              ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                          Else
+                                              ctx.Response.StatusCode = 404
+                                          End If
+                                          ctx.Response.Close()
+                                      End While
+                                  End Sub) With {.IsBackground = True}
+        serving.Start()
+        Return root
+    End Function
+
     ''' <summary>Clicks a button and returns the texts of the message boxes it showed.</summary>
     Public Function Click(button As Button, ParamArray answers As String()) As List(Of String)
         Return Answering(Sub() button.PerformClick(), answers)
