@@ -8,4 +8,12 @@ mkdir -p run/updates && cd run
 cp -n ../src/Resources/ferfurojo.png foto.png
 pgrep -f FirebaseServer.exe >/dev/null || { mono ../stubs/FirebaseServer/bin/Release/net48/FirebaseServer.exe ../stubs/FirebaseServer/seed.json 9000 & sleep 1; }
 if [ -z "$DISPLAY" ]; then export DISPLAY=:99; pgrep -x Xvfb >/dev/null || { Xvfb :99 -screen 0 1366x768x24 & sleep 1; }; fi
-FIREBASE_URL=http://127.0.0.1:9000/ mono ../src/bin/Release/net48/Downloader.exe "$@"
+# UPDATE_SERVER=http://127.0.0.1:8000/ points the update check at a local folder: the user setting
+# updateServer, in the user.config where Mono keeps this program's user settings.
+exe=$(cd ../src/bin/Release/net48 && pwd)/Downloader.exe
+if [ -n "$UPDATE_SERVER" ]; then
+  dir=~/.local/share/Downloader/Downloader.exe_Url_$(printf 'file://%s' "$exe" | sha1sum | cut -c1-40)
+  mkdir -p "$dir"
+  printf '<?xml version="1.0" encoding="utf-8"?>\n<configuration><userSettings><Downloader.My.MySettings><setting name="updateServer" serializeAs="String"><value>%s</value></setting></Downloader.My.MySettings></userSettings></configuration>\n' "$UPDATE_SERVER" > "$dir/user.config"
+fi
+FIREBASE_URL=http://127.0.0.1:9000/ mono "$exe" "$@"
