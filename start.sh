@@ -6,6 +6,8 @@ cd "$(dirname "$0")"
 dotnet build -c Release Downloader.sln -v q -nologo
 mkdir -p run/updates && cd run
 cp -n ../src/Resources/ferfurojo.png foto.png
+# The workshop PC's receipt logo, read by Form8 as "c:\intro.jpg" (a file of that name here).
+cp -n ../src/Resources/intropatinet2.png 'c:\intro.jpg'
 pgrep -f FirebaseServer.exe >/dev/null || { mono ../stubs/FirebaseServer/bin/Release/net48/FirebaseServer.exe ../stubs/FirebaseServer/seed.json 9000 & sleep 1; }
 if [ -z "$DISPLAY" ]; then export DISPLAY=:99; pgrep -x Xvfb >/dev/null || { Xvfb :99 -screen 0 1366x768x24 & sleep 1; }; fi
 # UPDATE_SERVER=http://127.0.0.1:8000/ points the update check at a local folder: the user setting

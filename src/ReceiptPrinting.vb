@@ -63,7 +63,8 @@ Public Module ReceiptPrinting
                 Dim parts = line.Text.Split(";"c)
                 Dim x As Single = left + line.Indent
                 For i = 0 To line.Widths.Length - 1
-                    Dim cell As New RectangleF(x, y, line.Widths(i), line.Font.GetHeight(e.Graphics))
+                    ' A height of 0 leaves the cell unclipped below.
+                    Dim cell As New RectangleF(x, y, line.Widths(i), 0)
                     e.Graphics.DrawString(If(i < parts.Length, parts(i), ""), line.Font, Brushes.Black, cell)
                     x += line.Widths(i)
                 Next

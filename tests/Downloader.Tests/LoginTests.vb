@@ -1,12 +1,9 @@
 Imports System.IO
 Imports System.Reflection
-Imports Newtonsoft.Json.Linq
 
 Public Class LoginTests
     Public Sub New()
-        Ui.Firebase.Tree.RemoveAll()
-        Ui.Firebase.Tree("Claves") = JObject.Parse("{""ABC123"": {""FullName"": ""Ana Lopez"", ""Ultima"": ""2026-12-01"", ""Sucursu"": ""Taller Centro"", ""Pais"": ""España"", ""Localidad"": ""Madrid"", ""UrlTall"": ""foto.png""}}")
-        Downloader.My.Resources.Resources.ferfurojo.Save("foto.png")
+        Ui.SeedLogin()
     End Sub
 
     ' The login screen as the program shows it at start.
@@ -16,17 +13,10 @@ Public Class LoginTests
         Return login
     End Function
 
-    Private Shared Function Login(code As String) As Downloader.Form2
-        Dim form = ShowLogin()
-        form.rollTbox.Text = code
-        Assert.Empty(Ui.Click(form.Button1))
-        Return form
-    End Function
-
     <Fact>
     Public Sub ValidCodeFillsLabelsAndEnablesWorkshopButtons()
         Ui.Run(Sub()
-                   Dim form = Login("ABC123")
+                   Dim form = Ui.Login("ABC123")
                    Assert.Equal({"Ana Lopez", "2026-12-01", "Taller Centro", "España", "Madrid"}, {form.nameTlabel.Text, form.horaTlabel.Text, form.Label12.Text, form.Label14.Text, form.Label16.Text})
                    Assert.Equal(New Size(185, 94), form.PictureBox1.Image.Size)
                    Assert.All({form.Button2, form.Button3, form.Button4, form.Button6, form.Button7, form.Button8, form.Button11}, Sub(b) Assert.True(b.Enabled, b.Text))
@@ -79,7 +69,7 @@ Public Class LoginTests
     <Fact>
     Public Sub LogoutDisablesWorkshopButtons()
         Ui.Run(Sub()
-                   Dim form = Login("ABC123")
+                   Dim form = Ui.Login("ABC123")
                    form.Button6.PerformClick()
                    Assert.Equal("", form.rollTbox.Text)
                    Assert.True(form.Button1.Enabled)
@@ -97,7 +87,7 @@ Public Class LoginTests
     <Fact>
     Public Sub UpdateCheckWithSameVersionSaysUpToDate()
         PointUpdatesAt("0.5")
-        Ui.Run(Sub() Assert.Equal({"Estas con lo ultimo! V: 0.5"}, Ui.Click(Login("ABC123").Button11)))
+        Ui.Run(Sub() Assert.Equal({"Estas con lo ultimo! V: 0.5"}, Ui.Click(Ui.Login("ABC123").Button11)))
     End Sub
 
     <Fact>
@@ -106,7 +96,7 @@ Public Class LoginTests
         File.Delete("AlmeVan_Setup.log")
         Directory.CreateDirectory("updates")
         Ui.Run(Sub()
-                   Dim shown = Ui.Click(Login("ABC123").Button11)
+                   Dim shown = Ui.Click(Ui.Login("ABC123").Button11)
                    Assert.Equal("Desactualizado!, Hay nueva version!...", shown(0))
                    Assert.Equal("Listo", shown(2))
                End Sub)

@@ -111,6 +111,28 @@ Public Module Ui
         Return root
     End Function
 
+    ''' <summary>Empties the stand-in's tree and gives it the login code ABC123.</summary>
+    Public Sub SeedLogin()
+        Firebase.Tree.RemoveAll()
+        Firebase.Tree("Claves") = Newtonsoft.Json.Linq.JObject.Parse("{""ABC123"": {""FullName"": ""Ana Lopez"", ""Ultima"": ""2026-12-01"", ""Sucursu"": ""Taller Centro"", ""Pais"": ""España"", ""Localidad"": ""Madrid"", ""UrlTall"": ""foto.png""}}")
+        Downloader.My.Resources.Resources.ferfurojo.Save("foto.png")
+    End Sub
+
+    ''' <summary>Shows the login screen, as the program does at start, and validates code.</summary>
+    Friend Function Login(code As String) As Downloader.Form2
+        Dim form = Forms().Form2
+        form.Show()
+        form.rollTbox.Text = code
+        Assert.Empty(Click(form.Button1))
+        Return form
+    End Function
+
+    ''' <summary>Clicks a button of the logged-in login screen and returns the form of type T it opened.</summary>
+    Friend Function OpenFromLogin(Of T As Form)(button As Func(Of Downloader.Form2, Button)) As T
+        Assert.Empty(Click(button(Login("ABC123"))))
+        Return Application.OpenForms.OfType(Of T)().Last(Function(f) f.Visible)
+    End Function
+
     ''' <summary>Clicks a button and returns the texts of the message boxes it showed.</summary>
     Public Function Click(button As Button, ParamArray answers As String()) As List(Of String)
         Return Answering(Sub() button.PerformClick(), answers)
