@@ -8,6 +8,9 @@ mkdir -p run/updates && cd run
 cp -n ../src/Resources/ferfurojo.png foto.png
 # The workshop PC's receipt logo, read by Form8 as "c:\intro.jpg" (a file of that name here).
 cp -n ../src/Resources/intropatinet2.png 'c:\intro.jpg'
+# The damage drawings' folders and files: c:/imagen/1, c:/imagen/2, the clean picture and the test text.
+mkdir -p c:/imagen/1 c:/imagen/2 && cp -n ../src/Resources/fondo_ojo_orig.png c:/imagen/pruebalimpia.png
+[ -e 'C:\UserFiles\TestFiles\test.txt' ] || echo prueba > 'C:\UserFiles\TestFiles\test.txt'
 pgrep -f FirebaseServer.exe >/dev/null || { mono ../stubs/FirebaseServer/bin/Release/net48/FirebaseServer.exe ../stubs/FirebaseServer/seed.json 9000 & sleep 1; }
 if [ -z "$DISPLAY" ]; then export DISPLAY=:99; pgrep -x Xvfb >/dev/null || { Xvfb :99 -screen 0 1366x768x24 & sleep 1; }; fi
 # UPDATE_SERVER=http://127.0.0.1:8000/ points the update check at a local folder: the user setting

@@ -108,7 +108,7 @@ Public Class Form18_fin
             bitmap.Save("c:/imagen/1/prueba.Jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
             FileClose(1)
 
-            Dim bm As New Bitmap("c:\imagen\1\prueba.Jpeg")
+            Dim bm As New Bitmap("c:/imagen/1/prueba.Jpeg")
             FileClose(1)
 
             TextBox1.Text = I2BB2I.ImageToBase64(bm)
@@ -132,7 +132,7 @@ Public Class Form18_fin
             My.Computer.FileSystem.CopyFile("c:/imagen/1/prueba.Jpeg",
     "c:/imagen/2/prueba2.Jpeg", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
             FileClose(1)
-            Dim bm As New Bitmap("c:\imagen\1\prueba.Jpeg")
+            Dim bm As New Bitmap("c:/imagen/1/prueba.Jpeg")
 
             TextBox1.Text = I2BB2I.ImageToBase64(bm)
             Form11.TextBox10.Text = I2BB2I.ImageToBase64(bm)
@@ -192,7 +192,7 @@ Public Class Form18_fin
 
         FileClose(1) 'a veces se queda un archivo abierto
         ' The base64 is taken from the saved JPEG file, not from the in-memory bitmap.
-        Dim bm As New Bitmap("c:\imagen\1\prueba.Jpeg")
+        Dim bm As New Bitmap("c:/imagen/1/prueba.Jpeg")
 
         FileClose(1)
         TextBox1.Text = I2BB2I.ImageToBase64(bm)

@@ -66,7 +66,7 @@ Public Class Form19
     Private Sub SaveFileDialog1_FileOk(ByVal sender As Object,
       ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         ' Save down the bitmap.
-        Dim bm As New Bitmap(Form2.PictureBox1.Image)
+        Dim bm As New Bitmap(PictureBox1.Image)
         Dim gr As Graphics =
                 Graphics.FromImage(bm)
         For Each path As System.Drawing.Drawing2D.GraphicsPath In

@@ -15,6 +15,12 @@ Partial Public Class Form2
         MsgBox("Me has encontrado! Que curioso! Comenta el siguiente codigo en cualquier video de mi canal y te doy una año gratis! CODIGO: 345543")
     End Sub
 
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
+        TopMost = False
+        Form11.Show()
+        Me.Hide()
+    End Sub
+
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         TopMost = False
         Form18_notorig.Show()

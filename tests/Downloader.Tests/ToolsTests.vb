@@ -2,6 +2,10 @@ Imports System.IO
 
 ' FrmMain (started by name) and the forms it opens: FrmDownload and FrmDecompress.
 Public Class ToolsTests
+    Public Sub New()
+        Directory.SetCurrentDirectory(Ui.WorkFolder)
+    End Sub
+
     <Fact>
     Public Sub MainButtonsOpenDownloadAndCompressForms()
         Ui.Run(Sub()

@@ -11,12 +11,12 @@ Imports System.Threading
 ''' belong to it), in a working folder of the test run, against the in-process Firebase stand-in.
 ''' </summary>
 Public Module Ui
+    '''<summary>The working folder of the run, where the workshop PC's C: files are made.</summary>
+    Public ReadOnly WorkFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "downloader-tests-" & Process.GetCurrentProcess().Id)).FullName
     Public ReadOnly Firebase As FirebaseServer = StartFirebase()
 
     Private Function StartFirebase() As FirebaseServer
-        Dim folder = Path.Combine(Path.GetTempPath(), "downloader-tests-" & Process.GetCurrentProcess().Id)
-        Directory.CreateDirectory(folder)
-        Directory.SetCurrentDirectory(folder)
+        Directory.SetCurrentDirectory(WorkFolder)
         Dim port = FreePort()
         Environment.SetEnvironmentVariable("FIREBASE_URL", "http://127.0.0.1:" & port & "/")
         Dim server As New FirebaseServer(port, "{}")
@@ -52,23 +52,38 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs action, answering each message box it shows with the next of buttons ("Yes", "No",
-    ''' "Cancel"; OK when none is left), and returns the boxes' texts in order.
+    ''' Runs action, answering each message box it shows with the next of answers ("Yes", "No",
+    ''' "Cancel"; OK when none is left) and each file dialog with the next answer as the file name
+    ''' ("Cancel" cancels it). Returns the message boxes' texts in order.
     ''' </summary>
-    Public Function Answering(action As Action, ParamArray buttons As String()) As List(Of String)
+    Public Function Answering(action As Action, ParamArray answers As String()) As List(Of String)
         Dim texts As New List(Of String)
         Dim seen As New HashSet(Of Form)
+        Dim used = 0
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                    If Not seen.Add(box) Then Continue For
-                    texts.Add(CStr(Field(box, "msgbox_text")))
-                    Dim wanted = If(texts.Count <= buttons.Length, buttons(texts.Count - 1), "OK")
-                    Dim choices = CType(Field(box, "buttons"), Button()).Where(Function(b) b IsNot Nothing)
-                    Dim choice = choices.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted)
-                    If choice Is Nothing Then choice = choices.First()
-                    choice.PerformClick()
+                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not seen.Contains(f)).ToList()
+                    Dim wanted = If(used < answers.Length, answers(used), "OK")
+                    If box.GetType().Name = "MessageBoxForm" Then
+                        seen.Add(box)
+                        used += 1
+                        texts.Add(CStr(Field(box.GetType(), box, "msgbox_text")))
+                        Dim choices = CType(Field(box.GetType(), box, "buttons"), Button()).Where(Function(b) b IsNot Nothing)
+                        Dim choice = choices.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted)
+                        If choice Is Nothing Then choice = choices.First()
+                        choice.PerformClick()
+                    ElseIf box.GetType().Name = "DialogForm" Then
+                        seen.Add(box)
+                        used += 1
+                        Dim dialog = Field(box.GetType(), box, "owner")
+                        If wanted = "Cancel" Then
+                            CType(Field(GetType(FileDialog), dialog, "cancelButton"), Button).PerformClick()
+                        Else
+                            CType(Field(GetType(FileDialog), dialog, "fileNameComboBox"), ComboBox).Text = wanted
+                            CType(Field(GetType(FileDialog), dialog, "openSaveButton"), Button).PerformClick()
+                        End If
+                    End If
                 Next
             End Sub
         timer.Start()
@@ -80,8 +95,8 @@ Public Module Ui
         Return texts
     End Function
 
-    Private Function Field(target As Object, name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    Private Function Field(type As Type, target As Object, name As String) As Object
+        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
     ''' <summary>The program's default form instances of the calling UI thread.</summary>
@@ -133,8 +148,18 @@ Public Module Ui
         Return Application.OpenForms.OfType(Of T)().Last(Function(f) f.Visible)
     End Function
 
-    ''' <summary>Clicks a button and returns the texts of the message boxes it showed.</summary>
-    Public Function Click(button As Button, ParamArray answers As String()) As List(Of String)
-        Return Answering(Sub() button.PerformClick(), answers)
+    ''' <summary>Clicks a button or menu item and returns the texts of the message boxes it showed.</summary>
+    Public Function Click(item As Object, ParamArray answers As String()) As List(Of String)
+        Return Answering(Sub() item.PerformClick(), answers)
     End Function
+
+    ''' <summary>Draws a stroke with the left button through the given points of a picture box.</summary>
+    Public Sub Stroke(box As PictureBox, ParamArray points As Point())
+        Dim send = Sub(name As String, p As Point) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+        send("OnMouseDown", points(0))
+        For Each p In points.Skip(1)
+            send("OnMouseMove", p)
+        Next
+        send("OnMouseUp", points.Last())
+    End Sub
 End Module
