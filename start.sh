@@ -13,12 +13,16 @@ mkdir -p c:/imagen/1 c:/imagen/2 && cp -n ../src/Resources/fondo_ojo_orig.png c:
 [ -e 'C:\UserFiles\TestFiles\test.txt' ] || echo prueba > 'C:\UserFiles\TestFiles\test.txt'
 pgrep -f FirebaseServer.exe >/dev/null || { mono ../stubs/FirebaseServer/bin/Release/net48/FirebaseServer.exe ../stubs/FirebaseServer/seed.json 9000 & sleep 1; }
 if [ -z "$DISPLAY" ]; then export DISPLAY=:99; pgrep -x Xvfb >/dev/null || { Xvfb :99 -screen 0 1366x768x24 & sleep 1; }; fi
-# UPDATE_SERVER=http://127.0.0.1:8000/ points the update check at a local folder: the user setting
-# updateServer, in the user.config where Mono keeps this program's user settings.
+# UPDATE_SERVER=http://127.0.0.1:8000/ and WHATSAPP_API=http://127.0.0.1:8700/v16.0/ point the update
+# check and Form20 at this machine: the user settings updateServer and whatsappApi, written into the
+# user.config where Mono keeps this program's user settings.
 exe=$(cd ../src/bin/Release/net48 && pwd)/Downloader.exe
-if [ -n "$UPDATE_SERVER" ]; then
+settings=""
+[ -z "$UPDATE_SERVER" ] || settings+="<setting name=\"updateServer\" serializeAs=\"String\"><value>$UPDATE_SERVER</value></setting>"
+[ -z "$WHATSAPP_API" ] || settings+="<setting name=\"whatsappApi\" serializeAs=\"String\"><value>$WHATSAPP_API</value></setting>"
+if [ -n "$settings" ]; then
   dir=~/.local/share/Downloader/Downloader.exe_Url_$(printf 'file://%s' "$exe" | sha1sum | cut -c1-40)
   mkdir -p "$dir"
-  printf '<?xml version="1.0" encoding="utf-8"?>\n<configuration><userSettings><Downloader.My.MySettings><setting name="updateServer" serializeAs="String"><value>%s</value></setting></Downloader.My.MySettings></userSettings></configuration>\n' "$UPDATE_SERVER" > "$dir/user.config"
+  echo "<?xml version=\"1.0\" encoding=\"utf-8\"?><configuration><userSettings><Downloader.My.MySettings>$settings</Downloader.My.MySettings></userSettings></configuration>" > "$dir/user.config"
 fi
 FIREBASE_URL=http://127.0.0.1:9000/ mono "$exe" "$@"

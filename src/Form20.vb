@@ -7,7 +7,7 @@ Public Class Form20
     End Sub
 
     Private Sub Form20_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        Main()
     End Sub
 
     ''' <summary>
@@ -80,7 +80,7 @@ Public Class Form20
         jsonBody.Add("messaging_product", "whatsapp")
 
         ' URL de la API de WhatsApp Business
-        Dim apiUrl As String = "https:/" & "/graph.facebook.com/v16.0/" & from & "/messages"
+        Dim apiUrl As String = My.Settings.whatsappApi & from & "/messages"
 
         ' Realiza la solicitud POST a la API de WhatsApp Business
         Dim response As System.Net.Http.HttpResponseMessage = httpClient.PostAsync(apiUrl, New System.Net.Http.StringContent(jsonBody.ToString(), System.Text.Encoding.UTF8, "application/json")).Result

@@ -67,6 +67,18 @@ Namespace My
                 Me("updateServer") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://graph.facebook.com/v16.0/")>  _
+        Public Property whatsappApi() As String
+            Get
+                Return CType(Me("whatsappApi"),String)
+            End Get
+            Set
+                Me("whatsappApi") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

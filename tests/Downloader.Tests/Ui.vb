@@ -59,6 +59,7 @@ Public Module Ui
     Public Function Answering(action As Action, ParamArray answers As String()) As List(Of String)
         Dim texts As New List(Of String)
         Dim seen As New HashSet(Of Form)
+        Dim fileAnswers As New Dictionary(Of Form, String)
         Dim used = 0
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick,
@@ -74,8 +75,12 @@ Public Module Ui
                         If choice Is Nothing Then choice = choices.First()
                         choice.PerformClick()
                     ElseIf box.GetType().Name = "DialogForm" Then
-                        seen.Add(box)
-                        used += 1
+                        ' Answered again on each tick until it closes: a dialog still being laid out may miss a click.
+                        If Not fileAnswers.ContainsKey(box) Then
+                            fileAnswers(box) = wanted
+                            used += 1
+                        End If
+                        wanted = fileAnswers(box)
                         Dim dialog = Field(box.GetType(), box, "owner")
                         If wanted = "Cancel" Then
                             CType(Field(GetType(FileDialog), dialog, "cancelButton"), Button).PerformClick()
