@@ -58,7 +58,6 @@ Namespace FireSharp
         Public Sub New(config As Config.FirebaseConfig)
             basePath = If(Environment.GetEnvironmentVariable("FIREBASE_URL"), config.BasePath)
             authSecret = config.AuthSecret
-            If String.IsNullOrEmpty(basePath) Then Throw New ArgumentException("BasePath")
         End Sub
 
         Public Function [Get](path As String) As Response.FirebaseResponse Implements Interfaces.IFirebaseClient.Get
