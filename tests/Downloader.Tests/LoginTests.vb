@@ -6,13 +6,6 @@ Public Class LoginTests
         Ui.SeedLogin()
     End Sub
 
-    ' The login screen as the program shows it at start.
-    Private Shared Function ShowLogin() As Downloader.Form2
-        Dim login = Ui.Forms().Form2
-        login.Show()
-        Return login
-    End Function
-
     <Fact>
     Public Sub ValidCodeFillsLabelsAndEnablesWorkshopButtons()
         Ui.Run(Sub()
@@ -26,7 +19,7 @@ Public Class LoginTests
     <Fact>
     Public Sub UnknownCodeCountsDownToTooManyTries()
         Ui.Run(Sub()
-                   Dim form = ShowLogin()
+                   Dim form = Ui.ShowLogin()
                    form.rollTbox.Text = "NOPE1"
                    Dim shown As New List(Of String)
                    For i = 1 To 3
@@ -41,7 +34,7 @@ Public Class LoginTests
     <Fact>
     Public Sub EmptyCodeIsRefusedAndUsesUpATry()
         Ui.Run(Sub()
-                   Dim form = ShowLogin()
+                   Dim form = Ui.ShowLogin()
                    For i = 1 To 3
                        Assert.Equal({"Campo codigo no puede estar vacio!!, Error: 0x1"}, Ui.Click(form.Button1))
                    Next
@@ -54,7 +47,7 @@ Public Class LoginTests
     <Fact>
     Public Sub CodeBoxTakesOnlyLettersAndDigits()
         Ui.Run(Sub()
-                   Dim box = ShowLogin().rollTbox
+                   Dim box = Ui.ShowLogin().rollTbox
                    Dim press = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
                    Dim handled = Function(c As Char)
                                      Dim e As New KeyPressEventArgs(c)
@@ -107,7 +100,7 @@ Public Class LoginTests
         Next
         Assert.Contains("instalador ejecutado", File.ReadAllText("AlmeVan_Setup.log"))
         ' The next start finishes the update by deleting the setup file.
-        Ui.Run(Sub() Assert.Equal({"Terminando actualizacion..."}, Ui.Answering(Sub() ShowLogin())))
+        Ui.Run(Sub() Assert.Equal({"Terminando actualizacion..."}, Ui.Answering(Sub() Ui.ShowLogin())))
         Assert.False(File.Exists("updates/AlmeVan_Setup.exe"))
     End Sub
 End Class

@@ -138,10 +138,16 @@ Public Module Ui
         Downloader.My.Resources.Resources.ferfurojo.Save("foto.png")
     End Sub
 
-    ''' <summary>Shows the login screen, as the program does at start, and validates code.</summary>
-    Friend Function Login(code As String) As Downloader.Form2
+    ''' <summary>Shows the login screen as the program does at start.</summary>
+    Friend Function ShowLogin() As Downloader.Form2
         Dim form = Forms().Form2
         form.Show()
+        Return form
+    End Function
+
+    ''' <summary>Shows the login screen and validates code.</summary>
+    Friend Function Login(code As String) As Downloader.Form2
+        Dim form = ShowLogin()
         form.rollTbox.Text = code
         Assert.Empty(Click(form.Button1))
         Return form
