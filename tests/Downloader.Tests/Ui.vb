@@ -82,12 +82,22 @@ Public Module Ui
                         End If
                         wanted = fileAnswers(box)
                         Dim dialog = Field(box.GetType(), box, "owner")
-                        If wanted = "Cancel" Then
-                            CType(Field(GetType(FileDialog), dialog, "cancelButton"), Button).PerformClick()
-                        Else
-                            CType(Field(GetType(FileDialog), dialog, "fileNameComboBox"), ComboBox).Text = wanted
-                            CType(Field(GetType(FileDialog), dialog, "openSaveButton"), Button).PerformClick()
-                        End If
+                        ' Mono's thread that draws the file list's thumbnails holds this lock while it waits
+                        ' for this thread; closing the dialog takes the lock, so it is taken here first.
+                        Dim view = Field(GetType(FileDialog), dialog, "mwfFileView")
+                        Dim thumbs = Field(view.GetType(), view, "thumbCreator")
+                        Dim gate = If(thumbs Is Nothing, New Object(), Field(thumbs.GetType(), thumbs, "lockobject"))
+                        If Not Monitor.TryEnter(gate) Then Continue For
+                        Try
+                            If wanted = "Cancel" Then
+                                CType(Field(GetType(FileDialog), dialog, "cancelButton"), Button).PerformClick()
+                            Else
+                                CType(Field(GetType(FileDialog), dialog, "fileNameComboBox"), ComboBox).Text = wanted
+                                CType(Field(GetType(FileDialog), dialog, "openSaveButton"), Button).PerformClick()
+                            End If
+                        Finally
+                            Monitor.Exit(gate)
+                        End Try
                     End If
                 Next
             End Sub
