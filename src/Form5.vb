@@ -15,8 +15,7 @@ Public Class Form5
     Dim Img As Image = My.Resources.intropatinet2
     Dim TransNo As String = "FAC10-20191204-002"
     ''' <summary>
-    ''' Evaluated once when the form is created, so every receipt printed from this instance shows
-    ''' that same time, not the moment of printing.
+    ''' Set again each time a receipt is printed, so it shows the moment of printing.
     ''' </summary>
     Dim TransDate As String = Format(Now, "yyyy-MM-dd HH:mm:ss")
 
@@ -89,15 +88,17 @@ Public Class Form5
         Dim _response As FireSharp.Response.FirebaseResponse = client.Get("Patines/" + rollTbox.Text)
 
         Dim obj As New Student
-        ' When nothing is stored under this chassis, obj is Nothing and the boxes keep their
-        ' current text without any message.
+        ' When nothing is stored under this chassis, obj is Nothing and the boxes are emptied.
         obj = _response.ResultAs(Of Student)()
 
         If obj IsNot Nothing Then
             nameTbox.Text = obj.FullName
             SecTbox.Text = obj.Section
             gradeTbox.Text = obj.Grade
-
+        Else
+            nameTbox.Text = ""
+            SecTbox.Text = ""
+            gradeTbox.Text = ""
         End If
     End Sub
 
@@ -158,6 +159,7 @@ Public Class Form5
         Print(" ")
 
         'Receipt infomation
+        TransDate = Format(Now, "yyyy-MM-dd HH:mm:ss")
         Print("MIB*4321-" & rollTbox.Text)
         Print(TransDate)
         Print(" ")

@@ -44,6 +44,10 @@ Public Class Form6
                 nameTbox.Text = result.FullName
                 SecTbox.Text = result.Section
                 gradeTbox.Text = result.Grade
+            Else
+                nameTbox.Text = ""
+                SecTbox.Text = ""
+                gradeTbox.Text = ""
             End If
         End If
     End Sub

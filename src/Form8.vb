@@ -20,8 +20,7 @@ Public Class Form8
     Dim TransNo2
     Dim TransNo As Integer
     ''' <summary>
-    ''' This is set once when the form is created, so every receipt from this instance shows that
-    ''' same time.
+    ''' Set again each time a receipt is printed, so it shows the moment of printing.
     ''' </summary>
     Dim TransDate As String = Format(Now, "yyyy-MM-dd HH:mm:ss")
     Dim dtItem As DataTable
@@ -94,12 +93,15 @@ Public Class Form8
             Dim student As FirebaseResponse = client.Get("Clientes/" & rollTbox.Text)
             Dim result As Student = New Student
             result = student.ResultAs(Of Student)
-            ' If nothing is stored under the code, the result is Nothing and the boxes keep their
-            ' current text.
+            ' If nothing is stored under the code, the result is Nothing and the boxes are emptied.
             If result IsNot Nothing Then
                 nameTbox.Text = result.FullName
                 SecTbox.Text = result.Section
                 gradeTbox.Text = result.Grade
+            Else
+                nameTbox.Text = ""
+                SecTbox.Text = ""
+                gradeTbox.Text = ""
             End If
         End If
     End Sub
@@ -160,6 +162,7 @@ Public Class Form8
         Print(StoreAddress & ";", {280}, 0)
         Print(" ")
         Print("TIENDA*STOCK")
+        TransDate = Format(Now, "yyyy-MM-dd HH:mm:ss")
         Print(TransDate)
 
         Print(" ")

@@ -53,15 +53,15 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub Form5DeleteRemovesTheRecordAndConsultThenLeavesTheBoxes()
+    Public Sub Form5DeleteRemovesTheRecordAndConsultThenEmptiesTheBoxes()
         Ui.Firebase.Tree("Patines") = JObject.Parse("{""CH-7"": {""FullName"": ""Ninebot""}, ""CH-8"": {""FullName"": ""Otro""}}")
         Ui.Run(Sub()
                    Dim panel = OpenForm5()
                    panel.rollTbox.Text = "CH-7"
                    Assert.Equal({"Eliminado correctamente."}, Ui.Click(panel.DeleteBtn))
-                   panel.nameTbox.Text = "sin cambiar"
+                   Fill(panel.nameTbox, panel.rollTbox, panel.gradeTbox, panel.SecTbox, {"Ninebot", "CH-7", "Pinchazo", "ayer"})
                    Assert.Empty(Ui.Click(panel.SelectBtn))
-                   Assert.Equal("sin cambiar", panel.nameTbox.Text)
+                   Assert.Equal("", panel.nameTbox.Text & panel.gradeTbox.Text & panel.SecTbox.Text)
                End Sub)
         Assert.Null(Stored("Patines.CH-7"))
         Assert.NotNull(Stored("Patines.CH-8"))
@@ -90,6 +90,9 @@ Public Class PanelTests
                    panel.nameTbox.Text = "" : panel.gradeTbox.Text = ""
                    Assert.Empty(Ui.Click(panel.SelectBtn))
                    Assert.Equal({"Marta Ruiz", "Paga al contado", "2"}, {panel.nameTbox.Text, panel.gradeTbox.Text, panel.SecTbox.Text})
+                   panel.rollTbox.Text = "CLI-404"
+                   Assert.Empty(Ui.Click(panel.SelectBtn))
+                   Assert.Equal("", panel.nameTbox.Text & panel.gradeTbox.Text & panel.SecTbox.Text)
                End Sub)
         Assert.Equal("Paga al contado", CStr(Stored("Clientes.CLI-1.Grade")))
     End Sub

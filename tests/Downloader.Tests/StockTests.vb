@@ -25,6 +25,8 @@ Public Class StockTests
                    Assert.Equal("11", CStr(Ui.Firebase.Tree.SelectToken("Stock.ST-1.Section")))
                    Assert.Equal({"Eliminado correctamente."}, Ui.Click(stock.DeleteBtn))
                    Assert.Null(Ui.Firebase.Tree.SelectToken("Stock.ST-1"))
+                   Assert.Empty(Ui.Click(stock.SelectBtn))
+                   Assert.Equal("", stock.nameTbox.Text & stock.gradeTbox.Text & stock.SecTbox.Text)
                    stock.Button1.PerformClick()
                    Assert.True(Ui.Forms().Form2.Visible)
                End Sub)
