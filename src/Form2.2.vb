@@ -39,7 +39,7 @@ Partial Public Class Form2
         Dim udade As String = getSrc(My.Settings.updateServer & "version.txt")
         'COMPROBAMOS VERSION
 
-        If udade.Contains(My.Settings.version) Then
+        If udade.Trim() = My.Settings.version Then
             MsgBox("Estas con lo ultimo! V: " & udade)
         Else
             'NO ESTA CON LO ULTIMO
@@ -73,6 +73,7 @@ Partial Public Class Form2
         Dim respStream As Stream = wr.GetResponseStream()
         Dim reader As StreamReader = New StreamReader(respStream)
         Dim source As String = reader.ReadToEnd()
+        wr.Close()
         Return source
     End Function
 

@@ -172,6 +172,7 @@ Partial Public Class Form2
         Using pen As Pen = New Pen(Color.Black, 2)
             e.Graphics.DrawPath(pen, path)
         End Using
+        path.Dispose()
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' An empty code still uses up an attempt, but the lockout check below is skipped.
@@ -249,6 +250,7 @@ Partial Public Class Form2
                     End If
                 Catch
                     MessageBox.Show("Parece que hay problemas de conexion a internet!")
+                    Button1.Enabled = True
                 End Try
             End If
         End If

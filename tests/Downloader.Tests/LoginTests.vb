@@ -17,6 +17,17 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub FailedPhotoLoadLetsTheCodeBeCheckedAgain()
+        Ui.Firebase.Tree("Claves")("XYZ789") = New Newtonsoft.Json.Linq.JObject(New Newtonsoft.Json.Linq.JProperty("FullName", "Luis"), New Newtonsoft.Json.Linq.JProperty("UrlTall", "sin-foto.png"))
+        Ui.Run(Sub()
+                   Dim form = Ui.ShowLogin()
+                   form.rollTbox.Text = "XYZ789"
+                   Assert.Equal({"Parece que hay problemas de conexion a internet!"}, Ui.Click(form.Button1))
+                   Assert.True(form.Button1.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UnknownCodeCountsDownToTooManyTries()
         Ui.Run(Sub()
                    Dim form = Ui.ShowLogin()
