@@ -82,7 +82,7 @@ Public Class Form18_fin
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If paths.Count > 0 Then
             Me.paths.RemoveAt(paths.Count - 1)
-            PictureBox1.Refresh()
+            PictureBox3.Refresh()
         End If
 
     End Sub
@@ -114,6 +114,7 @@ Public Class Form18_fin
             TextBox1.Text = I2BB2I.ImageToBase64(bm)
             Form11.TextBox10.Text = I2BB2I.ImageToBase64(bm)
             bitmap.Dispose()
+            bm.Dispose()
 
         ElseIf Not My.Computer.FileSystem.FileExists("c:/imagen/1/prueba.Jpeg") Then
             FileClose(1)
@@ -137,6 +138,7 @@ Public Class Form18_fin
             TextBox1.Text = I2BB2I.ImageToBase64(bm)
             Form11.TextBox10.Text = I2BB2I.ImageToBase64(bm)
             bitmap.Dispose()
+            bm.Dispose()
         End If
         Form11.Show()
         Form11.patin_upd()

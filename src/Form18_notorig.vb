@@ -30,6 +30,7 @@ Public Class Form18_notorig
     End Sub
 
     Private Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Return
         ' Strokes go onto a copy, so the shown image stays unmarked and Undo can still remove
         ' them.
         Dim bmp As New Bitmap(PictureBox1.Image)
@@ -38,7 +39,8 @@ Public Class Form18_notorig
             g.DrawPath(Pens.Orange, pth)
         Next pth
         g.Dispose()
-        bmp.Save("c:/imagen/prueba.png", ImageFormat.Png)
+        bmp.Save(SaveFileDialog1.FileName, ImageFormat.Png)
+        bmp.Dispose()
     End Sub
 
     Private Sub UndoToolStripButton_Click(sender As Object, e As EventArgs) Handles UndoToolStripButton.Click
@@ -55,13 +57,16 @@ Public Class Form18_notorig
 
     Private Sub CargarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CargarToolStripMenuItem.Click
         ' Only the background changes; existing strokes stay in the list and are drawn over it.
+        Dim old As Image = PictureBox1.Image
         PictureBox1.Image = System.Drawing.Image.FromFile("c:/imagen/pruebalimpia.png")
+        old.Dispose()
 
     End Sub
 
     Private Sub ConvertirATextoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConvertirATextoToolStripMenuItem.Click
         Dim bmp As Bitmap = New Bitmap("c:/imagen/pruebalimpia.png")
         TextBox1.Text = I2BB2I.ImageToBase64(bmp)
-        My.Computer.FileSystem.CopyFile("C:\UserFiles\TestFiles\test.txt", "C:\UserFiles\TestFiles2\test.txt", True)
+        bmp.Dispose()
+        If File.Exists("C:\UserFiles\TestFiles\test.txt") Then My.Computer.FileSystem.CopyFile("C:\UserFiles\TestFiles\test.txt", "C:\UserFiles\TestFiles2\test.txt", True)
     End Sub
 End Class

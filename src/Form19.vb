@@ -77,6 +77,7 @@ Public Class Form19
         gr.Dispose()
         ' Always written as PNG, whatever extension the user typed.
         bm.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Png)
+        bm.Dispose()
     End Sub
 
     Private Sub UndoToolStripButton_Click(ByVal sender As System.Object,
@@ -84,6 +85,7 @@ Public Class Form19
         ' With no strokes left, Undo does nothing instead of throwing.
         If paths.Count > 0 Then
             ' Remove the last GraphicsPath.
+            paths(paths.Count - 1).Dispose()
             paths.RemoveAt(paths.Count - 1)
 
             ' Redraw.

@@ -32,6 +32,12 @@ Public Class DrawingTests
                    Assert.True(paint.Visible)
                    Ui.Stroke(paint.PictureBox3, New Point(100, 100), New Point(150, 100), New Point(200, 100))
                    Ui.Stroke(paint.PictureBox3, New Point(100, 300), New Point(200, 300))
+                   ' Both undo buttons repaint the strokes' picture box.
+                   Dim painted = 0
+                   AddHandler paint.PictureBox3.Paint, Sub() painted += 1
+                   paint.Button3.PerformClick()
+                   Assert.Equal(1, painted)
+                   Ui.Stroke(paint.PictureBox3, New Point(100, 300), New Point(200, 300))
                    paint.Button7.PerformClick()
                    paint.Button6.PerformClick()
                    Assert.True(paint.IsDisposed)
@@ -77,20 +83,27 @@ Public Class DrawingTests
 
     <Fact>
     Public Sub Form18NotorigSavesLoadsAndConvertsToText()
+        Dim chosen = Path.GetFullPath("notorig.png")
         File.Delete("C:\UserFiles\TestFiles2\test.txt")
         Ui.Run(Sub()
                    Dim form = Ui.Forms().Form18_notorig
                    form.Show()
                    Ui.Stroke(form.PictureBox1, New Point(30, 40), New Point(90, 40))
-                   Ui.Click(form.SaveAsToolStripMenuItem)
+                   Ui.Click(form.SaveAsToolStripMenuItem, chosen)
                    Ui.Click(form.CargarToolStripMenuItem)
                    Assert.Equal(New Size(100, 50), form.PictureBox1.Image.Size)
                    Ui.Click(form.ConvertirATextoToolStripMenuItem)
                    Assert.Equal(New Size(100, 50), Downloader.I2BB2I.Base64ToImage(form.TextBox1.Text).Size)
+                   Assert.Equal("prueba", File.ReadAllText("C:\UserFiles\TestFiles2\test.txt"))
+
+                   ' Without the test file, convertir a texto still fills in the Base64.
+                   File.Delete("C:\UserFiles\TestFiles\test.txt")
+                   form.TextBox1.Text = ""
+                   Ui.Click(form.ConvertirATextoToolStripMenuItem)
+                   Assert.NotEmpty(form.TextBox1.Text)
                End Sub)
-        Using saved As New Bitmap("c:/imagen/prueba.png")
+        Using saved As New Bitmap(chosen)
             Assert.Equal(Color.Orange.ToArgb(), saved.GetPixel(60, 40).ToArgb())
         End Using
-        Assert.Equal("prueba", File.ReadAllText("C:\UserFiles\TestFiles2\test.txt"))
     End Sub
 End Class
