@@ -12,11 +12,11 @@ Public Class Base64Codec
         Try
             If String.Empty <> Base64String Then
                 bytes = Convert.FromBase64String(CStr(Base64String))
-                Using ms As New MemoryStream(bytes)
-                    img = CType(Image.FromStream(ms), Bitmap)
-                    ' Each successful decode writes a JPEG copy to a new temp file.
-                    If Not IsNothing(img) Then img.Save(Path.GetTempFileName(), ImageFormat.Jpeg)
-                End Using
+                ' The stream stays open: the bitmap reads from it for as long as the bitmap is used.
+                Dim ms As New MemoryStream(bytes)
+                img = CType(Image.FromStream(ms), Bitmap)
+                ' Each successful decode writes a JPEG copy to a new temp file.
+                If Not IsNothing(img) Then img.Save(Path.GetTempFileName(), ImageFormat.Jpeg)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")

@@ -14,16 +14,15 @@ Public Class Formqr
         Try
             ' Cloning keeps the saved copy apart from the control, whose image is replaced on
             ' every text change.
-            Dim img As Image = CType(QrCodeImgControl1.Image.Clone(), Image)
-            Dim guardar As New SaveFileDialog
-            guardar.AddExtension = True
-            guardar.Filter = "Imagen JPG (*.jpg)|*.jpg"
-            guardar.ShowDialog()
-            ' Cancelling the dialog leaves FileName empty, so nothing is written.
-            If Not String.IsNullOrEmpty(guardar.FileName) Then
-                img.Save(guardar.FileName)
-            End If
-            img.Dispose()
+            Using img As Image = CType(QrCodeImgControl1.Image.Clone(), Image), guardar As New SaveFileDialog
+                guardar.AddExtension = True
+                guardar.Filter = "Imagen JPG (*.jpg)|*.jpg"
+                guardar.ShowDialog()
+                ' Cancelling the dialog leaves FileName empty, so nothing is written.
+                If Not String.IsNullOrEmpty(guardar.FileName) Then
+                    img.Save(guardar.FileName, Imaging.ImageFormat.Jpeg)
+                End If
+            End Using
         Catch ex As Exception
             MsgBox("Error al guardar la imagen debido a: " & ex.ToString)
         End Try

@@ -19,10 +19,10 @@ Public Class I2BB2I
     End Function
 
     Public Shared Function ByteArrayToImage(ByVal data As Byte()) As Image
-        Using ms As New MemoryStream(data)
-            Dim img As Image = Image.FromStream(ms)
-            Return img
-        End Using
+        ' The stream stays open: the image reads from it for as long as the image is used.
+        Dim ms As New MemoryStream(data)
+        Dim img As Image = Image.FromStream(ms)
+        Return img
     End Function
 
     Public Shared Function Base64ToImage(ByVal text As String) As Image

@@ -19,8 +19,9 @@ Public Class frmImageViwer
     Private Sub btnUpConv_Click(sender As Object, e As EventArgs) Handles btnUpConv.Click
         Try
             ' Image.FromFile keeps the file open for as long as the image exists.
-            Dim objImage As Image = Image.FromFile(txtfilename.Text)
-            txtBase64Input.Text = objBase64Codec.ConvertImageToBase64(objImage)
+            Using objImage As Image = Image.FromFile(txtfilename.Text)
+                txtBase64Input.Text = objBase64Codec.ConvertImageToBase64(objImage)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")
         End Try
@@ -36,7 +37,9 @@ Public Class frmImageViwer
             dialog.RestoreDirectory = True
             If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 txtfilename.Text = dialog.FileName
+                Dim old As Image = PictureBoxImage.Image
                 PictureBoxImage.Image = System.Drawing.Image.FromFile(txtfilename.Text)
+                If old IsNot Nothing Then old.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")

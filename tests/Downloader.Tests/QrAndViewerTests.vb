@@ -6,10 +6,10 @@ Public Class QrAndViewerTests
         Directory.SetCurrentDirectory(Ui.WorkFolder)
     End Sub
 
+    ''' <summary>Dark or light for each pixel: a JPEG's small colour shifts leave a QR code the same.</summary>
     Private Shared Function Pixels(picture As Image) As String
-        Using bitmap As New Bitmap(picture), stream As New MemoryStream()
-            bitmap.Save(stream, Imaging.ImageFormat.Bmp)
-            Return Convert.ToBase64String(stream.ToArray())
+        Using bitmap As New Bitmap(picture)
+            Return String.Concat(From y In Enumerable.Range(0, bitmap.Height), x In Enumerable.Range(0, bitmap.Width) Select If(bitmap.GetPixel(x, y).GetBrightness() < 0.5, "#", " "))
         End Using
     End Function
 
