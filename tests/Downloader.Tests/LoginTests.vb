@@ -18,7 +18,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub FailedPhotoLoadLetsTheCodeBeCheckedAgain()
-        Ui.Firebase.Tree("Claves")("XYZ789") = New Newtonsoft.Json.Linq.JObject(New Newtonsoft.Json.Linq.JProperty("FullName", "Luis"), New Newtonsoft.Json.Linq.JProperty("UrlTall", "sin-foto.png"))
+        Ui.Firebase.Tree("Claves")("XYZ789") = Newtonsoft.Json.Linq.JObject.Parse("{""FullName"": ""Luis"", ""UrlTall"": ""sin-foto.png""}")
         Ui.Run(Sub()
                    Dim form = Ui.ShowLogin()
                    form.rollTbox.Text = "XYZ789"
