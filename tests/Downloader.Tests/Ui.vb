@@ -60,6 +60,7 @@ Public Module Ui
         Dim texts As New List(Of String)
         Dim seen As New HashSet(Of Form)
         Dim fileAnswers As New Dictionary(Of Form, String)
+        Dim stopped As New HashSet(Of Object)
         Dim used = 0
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick,
@@ -82,13 +83,18 @@ Public Module Ui
                         End If
                         wanted = fileAnswers(box)
                         Dim dialog = Field(box.GetType(), box, "owner")
-                        ' Mono's thread that draws the file list's thumbnails holds this lock while it waits
-                        ' for this thread; closing the dialog takes the lock, so it is taken here first.
+                        ' Mono's thread that draws the file list's thumbnails calls this thread while it
+                        ' holds a lock that closing the dialog takes, and fails on a closed list: it is
+                        ' stopped first, and the dialog answered on a later tick, with the lock held.
                         Dim view = Field(GetType(FileDialog), dialog, "mwfFileView")
                         Dim thumbs = Field(view.GetType(), view, "thumbCreator")
                         Dim gate = If(thumbs Is Nothing, New Object(), Field(thumbs.GetType(), thumbs, "lockobject"))
                         If Not Monitor.TryEnter(gate) Then Continue For
                         Try
+                            If thumbs IsNot Nothing AndAlso stopped.Add(thumbs) Then
+                                thumbs.GetType().GetMethod("Stop").Invoke(thumbs, Nothing)
+                                Continue For
+                            End If
                             If wanted = "Cancel" Then
                                 CType(Field(GetType(FileDialog), dialog, "cancelButton"), Button).PerformClick()
                             Else
