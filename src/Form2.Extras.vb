@@ -36,11 +36,11 @@ Partial Public Class Form2
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         'CODIGO PARA VER LA ULTIMA VERSION
         'COGEMOS EL ARCHIVO
-        Dim udade As String = getSrc(My.Settings.updateServer & "version.txt")
+        Dim latestVersion As String = getSrc(My.Settings.updateServer & "version.txt")
         'COMPROBAMOS VERSION
 
-        If udade.Trim() = My.Settings.version Then
-            MsgBox("Estas con lo ultimo! V: " & udade)
+        If latestVersion.Trim() = My.Settings.version Then
+            MsgBox("Estas con lo ultimo! V: " & latestVersion)
         Else
             'NO ESTA CON LO ULTIMO
             MsgBox("Desactualizado!, Hay nueva version!...")
@@ -51,12 +51,12 @@ Partial Public Class Form2
                 My.Computer.FileSystem.DeleteFile(CurDir() & "/updates/AlmeVan_Setup.exe")
                 MsgBox("Ok, Descargando lo ultimo...")
                 'DESCARGAMOS EL ARCHIVO DE AUTOINSTALACION CON LA ULTIMA VERSION
-                My.Computer.Network.DownloadFile(My.Settings.updateServer & udade & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
+                My.Computer.Network.DownloadFile(My.Settings.updateServer & latestVersion & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
                 MsgBox("Listo")
             Else
                 MsgBox("Ok, Descargando...")
                 'DESCARGAMOS EL ARCHIVO DE AUTOINSTALACION CON LA ULTIMA VERSION
-                My.Computer.Network.DownloadFile(My.Settings.updateServer & udade & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
+                My.Computer.Network.DownloadFile(My.Settings.updateServer & latestVersion & "/AlmeVan_Setup.exe", CurDir() & "/updates/AlmeVan_Setup.exe")
                 MsgBox("Listo")
             End If
             MsgBox(CurDir() & "/updates/AlmeVan_Setup.exe")
@@ -68,8 +68,8 @@ Partial Public Class Form2
     End Sub
 
     Private Function getSrc(ByVal url As String)
-        Dim myObjectOFHttpWebRequestType As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)
-        Dim wr As HttpWebResponse = DirectCast(myObjectOFHttpWebRequestType.GetResponse(), HttpWebResponse)
+        Dim request As HttpWebRequest = DirectCast(WebRequest.Create(url), HttpWebRequest)
+        Dim wr As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
         Dim respStream As Stream = wr.GetResponseStream()
         Dim reader As StreamReader = New StreamReader(respStream)
         Dim source As String = reader.ReadToEnd()
@@ -82,9 +82,9 @@ Partial Public Class Form2
 
     End Sub
 
-    Private Sub txtOLDBuildingName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles rollTbox.KeyPress
+    Private Sub rollTbox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles rollTbox.KeyPress
         'Compares what key was pressed to the valid characters
-        e.Handled = Not ValidCharsrolltbox.IndexOf(e.KeyChar) > -1 AndAlso Not e.KeyChar = Convert.ToChar(8)
+        e.Handled = Not ValidCharsrolltbox.IndexOf(e.KeyChar) > -1 AndAlso Not e.KeyChar = ControlChars.Back
     End Sub
 
 

@@ -135,12 +135,11 @@ Partial Public Class Form2
 
     End Sub
     ''' <summary>
-    ''' diam is the full arc diameter, not the radius. Each corner arc sits in a diam-by-diam box
-    ''' placed in that corner.
+    ''' diameter is the full arc diameter, not the radius. Each corner arc sits in a
+    ''' diameter-by-diameter box placed in that corner.
     ''' </summary>
-    Private Function RoundedRectangle(ByVal rect As RectangleF, ByVal diam As Single) As GraphicsPath
+    Private Function RoundedRectangle(ByVal rect As RectangleF, ByVal diameter As Single) As GraphicsPath
         'Calculate corners
-        Dim diameter As Single = diam
         ' RectangleF is a value type, so moving this local box only changes the copy. The order
         ' matters. X moves right for the top-right arc, then Y moves down for the bottom-right
         ' arc, then X returns left with Y kept for the bottom-left arc.
@@ -194,13 +193,12 @@ Partial Public Class Form2
 
                 Try
                     ' Obtenemos la clave escrita 
-                    Dim get1 As FirebaseResponse = client.Get("Claves/" + rollTbox.Text)
+                    Dim response As FirebaseResponse = client.Get("Claves/" + rollTbox.Text)
 
                     ' Cargamos el objeto obtenido de la respuesta
-                    Dim fobj As Student = New Student()
                     ' A missing node comes back as JSON null, which deserializes to Nothing. The
                     ' check below relies on that.
-                    fobj = get1.ResultAs(Of Student)()
+                    Dim fobj As Student = response.ResultAs(Of Student)()
 
                     ' Comprobamos si existe la clave para validarlo 
                     If fobj IsNot Nothing Then
