@@ -159,7 +159,7 @@ Public Class Form18_fin
     ''' Form11's image is used when present, else the default picture; both boxes get the same image
     ''' so drawn and saved strokes line up.
     ''' </summary>
-    Private Sub Form18_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form18_fin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Form11.PictureBox2.Image Is Nothing Then
 
             PictureBox1.Image = My.Resources.fondo_ojo_orig

@@ -23,7 +23,7 @@ Public Class Form5
     Dim dtItem As DataTable
     Dim arrWidth() As Integer
     Dim arrFormat() As StringFormat
-    Dim c As New PrintingFormat() 'Call alignment class
+    Dim alignment As New PrintingFormat() 'Call alignment class
 
     Dim dblSubtotal As Double = 0
     Dim dblQty As Double = 0
@@ -35,9 +35,9 @@ Public Class Form5
     Public Sub Data_Load() 'Monta los campos a imprimir
         dtItem = New DataTable
         With dtItem.Columns
-            .Add("itemname", Type.GetType("System.String"))
-            .Add("qty", Type.GetType("System.String"))
-            .Add("price", Type.GetType("System.String"))
+            .Add("itemname", GetType(String))
+            .Add("qty", GetType(String))
+            .Add("price", GetType(String))
         End With
         Dim row As DataRow = dtItem.NewRow
         row("itemname") = nameTbox.Text
@@ -45,7 +45,7 @@ Public Class Form5
         row("price") = gradeTbox.Text
         dtItem.Rows.Add(row)
     End Sub
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form5_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Puts focus in the chassis box, since every database action is keyed on it.
         rollTbox.Select()
         Try
@@ -74,7 +74,7 @@ Public Class Form5
 
         ' The chassis text forms the record path, so saving the same number again replaces the
         ' stored record.
-        Dim response As FireSharp.Response.SetResponse = client.Set(Of Student)("Patines/" + rollTbox.Text, data)
+        client.Set(Of Student)("Patines/" + rollTbox.Text, data)
 
         MessageBox.Show("Guardado con exito.")
 
@@ -85,11 +85,10 @@ Public Class Form5
             MessageBox.Show("Campo Nº Chassis no puede estar vacio!!, Error: 0x6")
             Return
         End If
-        Dim _response As FireSharp.Response.FirebaseResponse = client.Get("Patines/" + rollTbox.Text)
+        Dim response As FireSharp.Response.FirebaseResponse = client.Get("Patines/" + rollTbox.Text)
 
-        Dim obj As New Student
         ' When nothing is stored under this chassis, obj is Nothing and the boxes are emptied.
-        obj = _response.ResultAs(Of Student)()
+        Dim obj As Student = response.ResultAs(Of Student)()
 
         If obj IsNot Nothing Then
             nameTbox.Text = obj.FullName
@@ -116,7 +115,7 @@ Public Class Form5
             }
 
         ' All four fields are sent, so empty boxes overwrite the stored values with empty text.
-        Dim _response As FireSharp.Response.FirebaseResponse = client.Update(Of Student)("Patines/" + rollTbox.Text, data)
+        client.Update(Of Student)("Patines/" + rollTbox.Text, data)
 
         MessageBox.Show("Actualizada correctamente.")
 
@@ -129,7 +128,7 @@ Public Class Form5
         End If
         ' The response is not inspected; the message follows any call that returns without
         ' throwing.
-        Dim _response As FireSharp.Response.FirebaseResponse = client.Delete("Patines/" + rollTbox.Text)
+        client.Delete("Patines/" + rollTbox.Text)
 
 
         MessageBox.Show("Eliminado correctamente.")
@@ -167,7 +166,7 @@ Public Class Form5
         'Items header
         SetFont("Courier New", 8, FontStyle.Bold)
         arrWidth = {90, 40, 50, 70}
-        arrFormat = {c.MidLeft, c.MidRight, c.MidRight, c.MidRight}
+        arrFormat = {alignment.MidLeft, alignment.MidRight, alignment.MidRight, alignment.MidRight}
         SetFont("Courier New", 8, FontStyle.Regular)
         Print("--------------------------------")
         Print(" ")
@@ -177,7 +176,7 @@ Public Class Form5
 
         'Subtotal
         arrWidth = {130, 120}
-        arrFormat = {c.MidLeft, c.MidRight}
+        arrFormat = {alignment.MidLeft, alignment.MidRight}
 
         SetFont("Courier New", 8, FontStyle.Bold)
         Print("Nº Chassis: " & rollTbox.Text)

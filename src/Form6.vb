@@ -29,7 +29,7 @@ Public Class Form6
                 .Grade = gradeTbox.Text,
                 .Section = SecTbox.Text
             }
-            Dim Response As SetResponse = client.Set(Of Student)("Stock/" & rollTbox.Text, student)
+            client.Set(Of Student)("Stock/" & rollTbox.Text, student)
             MessageBox.Show("Guardado con exito.")
         End If
     End Sub
@@ -38,8 +38,8 @@ Public Class Form6
         If rollTbox.Text = "" Then
             MessageBox.Show("Campo codigo no puede estar vacio!!, Error: 0x1")
         Else
-            Dim student As FirebaseResponse = client.Get("Stock/" & rollTbox.Text)
-            Dim result As Student = student.ResultAs(Of Student)
+            Dim response As FirebaseResponse = client.Get("Stock/" & rollTbox.Text)
+            Dim result As Student = response.ResultAs(Of Student)
             If result IsNot Nothing Then
                 nameTbox.Text = result.FullName
                 SecTbox.Text = result.Section
@@ -63,7 +63,7 @@ Public Class Form6
                 .Grade = gradeTbox.Text,
                 .Section = SecTbox.Text
             }
-            Dim Response As FirebaseResponse = client.Update(Of Student)("Stock/" & rollTbox.Text, student)
+            client.Update(Of Student)("Stock/" & rollTbox.Text, student)
             MessageBox.Show("Actualizada correctamente.")
         End If
     End Sub
@@ -72,7 +72,7 @@ Public Class Form6
         If rollTbox.Text = "" Then
             MessageBox.Show("Campo codigo no puede estar vacio!!, Error: 0x1")
         Else
-            Dim Response As FirebaseResponse = client.Delete("Stock/" & rollTbox.Text)
+            client.Delete("Stock/" & rollTbox.Text)
             MessageBox.Show("Eliminado correctamente.")
         End If
     End Sub

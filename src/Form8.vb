@@ -26,7 +26,7 @@ Public Class Form8
     Dim dtItem As DataTable
     Dim arrWidth() As Int32
     Dim arrFormat() As StringFormat
-    Dim c As New PrintingFormat
+    Dim alignment As New PrintingFormat
     Dim dblSubtotal As Double = 0
     Dim dblQty As Double = 0
     Dim dblPayment As Double = 50000
@@ -40,9 +40,9 @@ Public Class Form8
         dtItem = New DataTable
 
         With dtItem.Columns
-            .Add("itemname", Type.GetType("System.String"))
-            .Add("qty", Type.GetType("System.String"))
-            .Add("price", Type.GetType("System.String"))
+            .Add("itemname", GetType(String))
+            .Add("qty", GetType(String))
+            .Add("price", GetType(String))
         End With
         drItem = dtItem.NewRow
         drItem("itemname") = nameTbox.Text
@@ -53,7 +53,7 @@ Public Class Form8
 #End Region
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form8_Load(sender As Object, e As EventArgs) Handles Me.Load
         nameTbox.Text = ""
         rollTbox.Text = ""
         gradeTbox.Text = ""
@@ -81,7 +81,7 @@ Public Class Form8
             }
             ' Set replaces whatever is stored under Clientes/<code>, so adding a code that already
             ' exists overwrites that record.
-            Dim Response As SetResponse = client.Set(Of Student)("Clientes/" & rollTbox.Text, student)
+            client.Set(Of Student)("Clientes/" & rollTbox.Text, student)
             MessageBox.Show("Guardado con exito.")
         End If
     End Sub
@@ -90,9 +90,8 @@ Public Class Form8
         If rollTbox.Text = "" Then
             MessageBox.Show("Campo codigo no puede estar vacio!!, Error: 0x1")
         Else
-            Dim student As FirebaseResponse = client.Get("Clientes/" & rollTbox.Text)
-            Dim result As Student = New Student
-            result = student.ResultAs(Of Student)
+            Dim response As FirebaseResponse = client.Get("Clientes/" & rollTbox.Text)
+            Dim result As Student = response.ResultAs(Of Student)
             ' If nothing is stored under the code, the result is Nothing and the boxes are emptied.
             If result IsNot Nothing Then
                 nameTbox.Text = result.FullName
@@ -118,7 +117,7 @@ Public Class Form8
                 .Grade = gradeTbox.Text,
                 .Section = SecTbox.Text
             }
-            Dim Response As FirebaseResponse = client.Update(Of Student)("Clientes/" & rollTbox.Text, student)
+            client.Update(Of Student)("Clientes/" & rollTbox.Text, student)
             MessageBox.Show("Actualizada correctamente.")
         End If
 
@@ -133,7 +132,7 @@ Public Class Form8
         ' DefaultButton2 makes No the default, so pressing Enter does not delete.
         msg = MsgBox("Text", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Esta seguro?")
         If msg = vbYes Then
-            Dim Response As FirebaseResponse = client.Delete("Clientes/" & rollTbox.Text)
+            client.Delete("Clientes/" & rollTbox.Text)
             MessageBox.Show("Eliminado correctamente.")
         Else
             MessageBox.Show("nada")
@@ -168,7 +167,7 @@ Public Class Form8
         Print(" ")
         SetFont("Courier New", 8, FontStyle.Bold)
         arrWidth = {90, 40, 50, 70}
-        arrFormat = {c.MidLeft, c.MidRight, c.MidRight, c.MidRight}
+        arrFormat = {alignment.MidLeft, alignment.MidRight, alignment.MidRight, alignment.MidRight}
 
         SetFont("Courier New", 8, FontStyle.Regular)
         Print("--------------------------------")
@@ -178,7 +177,7 @@ Public Class Form8
         dblSubtotal = 0
         dblQty = 0
         arrWidth = {130, 120}
-        arrFormat = {c.MidLeft, c.MidRight}
+        arrFormat = {alignment.MidLeft, alignment.MidRight}
         SetFont("Courier New", 8, FontStyle.Bold)
         Print("Codigo: " + rollTbox.Text)
         Print("Modelo: " + nameTbox.Text)

@@ -30,7 +30,7 @@ Public Class Formqr
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Formqr_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 End Class
