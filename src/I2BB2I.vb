@@ -12,25 +12,19 @@ Public Class I2BB2I
     Public Shared Function ImageToBase64(ByVal img As Image) As String
 
         ' Base64 output is four characters per three bytes, so 300 bytes give 400 characters.
-        Dim bytes As Byte() = ImageToByteArray(img)
-        Dim str As String = Convert.ToBase64String(bytes)
-        Return str
+        Return Convert.ToBase64String(ImageToByteArray(img))
 
     End Function
 
     Public Shared Function ByteArrayToImage(ByVal data As Byte()) As Image
         ' The stream stays open: the image reads from it for as long as the image is used.
-        Dim ms As New MemoryStream(data)
-        Dim img As Image = Image.FromStream(ms)
-        Return img
+        Return Image.FromStream(New MemoryStream(data))
     End Function
 
     Public Shared Function Base64ToImage(ByVal text As String) As Image
 
         ' Text that is not valid Base64 raises FormatException here.
-        Dim data As Byte() = Convert.FromBase64String(text)
-        Dim img As Image = ByteArrayToImage(data)
-        Return img
+        Return ByteArrayToImage(Convert.FromBase64String(text))
 
     End Function
 
